@@ -244,6 +244,49 @@ Partial Public Class CynoLiaGraph
             CynoLiaGraph_YMin = YMin
         End If
     End Sub
+    ''' <summary>
+    ''' Draws the plot area inside the left and bottom margins: the grid, the labels at the grid
+    ''' lines and every curve's points scaled from 0..XSize and YMin..YMax; then shows the panel.
+    ''' </summary>
+    Public Sub DessineGraph()
+        Dim Largeur As Integer = FondPt.Width - CynoLiaGraph_MargeGauche
+        Dim Hauteur As Integer = FondPt.Height - CynoLiaGraph_MargeBas
+        If Largeur < 1 Or Hauteur < 1 Then Exit Sub
+        PictureZonePt.SetBounds(CynoLiaGraph_MargeGauche, 0, Largeur, Hauteur)
+        Dim Image As New Bitmap(Largeur, Hauteur)
+        Using G As Graphics = Graphics.FromImage(Image), Crayon As New Pen(CynoLiaGraph_ColorGrid)
+            G.Clear(PictureZonePt.BackColor)
+            'Grille et étiquettes
+            For i = 0 To CynoLiaGraph_XGridNumber - 2
+                Dim X As Integer = (i + 1) * Largeur / CynoLiaGraph_XGridNumber
+                G.DrawLine(Crayon, X, 0, X, Hauteur)
+                XLabelPt(i).Text = Format((i + 1) * CynoLiaGraph_XSize / CynoLiaGraph_XGridNumber, "0.#")
+                XLabelPt(i).Location = New Point(CynoLiaGraph_MargeGauche + X - XLabelPt(i).Width / 2, Hauteur)
+            Next
+            For i = 0 To CynoLiaGraph_YGridNumber - 2
+                Dim Y As Integer = Hauteur - (i + 1) * Hauteur / CynoLiaGraph_YGridNumber
+                G.DrawLine(Crayon, 0, Y, Largeur, Y)
+                YLabelPt(i).Text = Format(CynoLiaGraph_YMin + (i + 1) * (CynoLiaGraph_YMax - CynoLiaGraph_YMin) / CynoLiaGraph_YGridNumber, "0.#")
+                YLabelPt(i).Location = New Point(CynoLiaGraph_MargeGauche - YLabelPt(i).Width, Y - YLabelPt(i).Height / 2)
+            Next
+            'Courbes
+            For c = 0 To CynoLiaGraph_NbCourbe - 1
+                If CynoLiaGraph_Courbes(c).Pointeur >= 2 Then
+                    Dim Points(CynoLiaGraph_Courbes(c).Pointeur - 1) As PointF
+                    For p = 0 To CynoLiaGraph_Courbes(c).Pointeur - 1
+                        Points(p).X = CynoLiaGraph_Courbes(c).CourbeX(p) * Largeur / CynoLiaGraph_XSize
+                        Points(p).Y = Hauteur - (CynoLiaGraph_Courbes(c).CourbeY(p) - CynoLiaGraph_YMin) * Hauteur / (CynoLiaGraph_YMax - CynoLiaGraph_YMin)
+                    Next
+                    Using CrayonCourbe As New Pen(CynoLiaGraph_ColorList(c))
+                        G.DrawLines(CrayonCourbe, Points)
+                    End Using
+                End If
+            Next
+        End Using
+        If PictureZonePt.Image IsNot Nothing Then PictureZonePt.Image.Dispose()
+        PictureZonePt.Image = Image
+        FondPt.Visible = True
+    End Sub
     Public Sub PlotXY(ByVal Courbe As Integer, ByVal X As Double, ByVal Y As Double)
 
         ' Once a curve holds 2000 points, further points are dropped without any error.

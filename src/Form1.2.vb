@@ -71,7 +71,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
 
         ' ReDim Preserve keeps the existing surfaces and grows the array to NbSurface + 1 slots,
         ' so the new surface goes in index NbSurface. With two surfaces (indices 0 and 1), the
@@ -119,21 +119,21 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub numHF_TempExt_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub numHF_TempExt_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numHF_TempExt.ValueChanged
 
         'Dès que l'utilisateur change manuellement la température extérieure, cette valeur est imposée pour la simulation
         SimTempExt = numHF_TempExt.Value
 
     End Sub
 
-    Private Sub tbHF_Ensoleillement_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbHF_Ensoleillement_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbSimSoleilEnsoleillement.Scroll
 
         'Actualisation de l'ensoleillement dès qu'il est modifié
         SimSoleilEnsoleillement = tbSimSoleilEnsoleillement.Value / 100
 
     End Sub
 
-    Private Sub tbSimSoleilEnsoleillement_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tbSimSoleilEnsoleillement_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbSimSoleilEnsoleillement.ValueChanged
 
         'Le texte au dessus de la barre de défilement s'actualise avec le pourcentage souhaité
         lbSimSoleilEnsoleillement.Text = Str(tbSimSoleilEnsoleillement.Value) & "%"
@@ -154,15 +154,15 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub dtHF_Moment_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtHF_Moment_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtHF_Moment.ValueChanged
 
         Dim ValAltitude As Double
         Dim ValAzimut As Double
 
         Try
-            ' CDbl reads the latitude and longitude text with the current culture. If the parsing
-            ' or the calculation throws, the three result boxes keep their previous values.
-            CalculPositionSoleil(dtHF_Moment.Value, CDbl(OptionsForm.txtLatitude.Text), CDbl(OptionsForm.txtLongitude.Text), ValAzimut, ValAltitude)
+            ' The project's own site is used. If the calculation throws, the three result boxes
+            ' keep their previous values.
+            CalculPositionSoleil(dtHF_Moment.Value, Latitude, Longitude, ValAzimut, ValAltitude)
             txtCS_Azimut.Text = CStr(ValAzimut)
             txtCS_Altitude.Text = CStr(ValAltitude)
             ' The ground radiation depends only on the altitude read from the call above, so it
@@ -175,5 +175,126 @@ Partial Public Class Form1
 
     End Sub
 
+
+    'Vrai pendant que les champs de détail sont remplis à partir d'une surface
+    Private Remplissage As Boolean
+
+    Public Sub MiseAJourChampsSimulation()
+        dtHF_Moment.Value = SimFixeDateHeure
+        numHF_TempExt.Value = SimFixeTempExt
+        tbSimSoleilEnsoleillement.Value = SimSoleilEnsoleillement * 100
+        tbSimSoleilEnsoleillementB.Value = SimSoleilEnsoleillement * 100
+        dtJ_Date.Value = SimJourDate
+        numJ_TempExtMin.Value = SimJourTempExtMin
+        numJ_TempExtMax.Value = SimJourTempExtMax
+        txtA_DonneesMeteo.Text = SimAnnuelleDonneesMeteo
+        dtA_DateDebut.Value = SimAnnuelleDateDepart
+        dtA_DateFin.Value = SimAnnuelleDateFin
+    End Sub
+
+    Public Sub MiseAJourParametresSimulation()
+        SimFixeDateHeure = dtHF_Moment.Value
+        SimFixeTempExt = numHF_TempExt.Value
+        ' The Journée tab has its own sunshine bar; the other tabs use the Heure Fixe one.
+        SimSoleilEnsoleillement = IIf(tcSimulation.SelectedIndex = 1, tbSimSoleilEnsoleillementB.Value, tbSimSoleilEnsoleillement.Value) / 100
+        SimJourDate = dtJ_Date.Value
+        SimJourTempExtMin = numJ_TempExtMin.Value
+        SimJourTempExtMax = numJ_TempExtMax.Value
+        SimAnnuelleDonneesMeteo = txtA_DonneesMeteo.Text
+        SimAnnuelleDateDepart = dtA_DateDebut.Value
+        SimAnnuelleDateFin = dtA_DateFin.Value
+    End Sub
+
+    Public Sub MiseAJourChampsOptions()
+        With OptionsForm
+            .txtLatitude.Text = Latitude
+            .txtLongitude.Text = Longitude
+            .numTempSol.Value = TempSol
+            .numOrientationMaison.Value = OrientationMaison
+            .numChauffageTempSet.Value = ChauffageSetPoint
+            .numChauffageEfficacite.Value = ChauffageEfficacite * 100
+            .txtChauffageMaxPower.Text = ChauffageMaxPower
+            .numChauffageNbPers.Value = ChauffageNbPersonne
+            .txtChauffageCout.Text = ChauffageCout
+            .numClimTempSet.Value = ClimSetPoint
+            .numClimEfficacite.Value = ClimEfficacite * 100
+            .txtClimMaxPower.Text = ClimMaxPower
+            .txtClimCout.Text = ClimCout
+            .txtEchangeurDebit.Text = EchangeurDebit
+            .numEchangeEfficacite.Value = EchangeurEfficacite * 100
+            .txtFuites.Text = FuitesDebit
+            .txtVolumeInterieur.Text = VolumeInterieur
+            .txtVolumeBeton.Text = VolumeBeton
+            .txtVolumeEau.Text = VolumeEau
+        End With
+    End Sub
+
+    Public Sub MiseAJourParametresOptions()
+        With OptionsForm
+            Latitude = MonCDbl(.txtLatitude.Text, DecimalSeparator)
+            Longitude = MonCDbl(.txtLongitude.Text, DecimalSeparator)
+            TempSol = .numTempSol.Value
+            OrientationMaison = .numOrientationMaison.Value
+            ChauffageSetPoint = .numChauffageTempSet.Value
+            ChauffageEfficacite = .numChauffageEfficacite.Value / 100
+            ChauffageMaxPower = MonCDbl(.txtChauffageMaxPower.Text, DecimalSeparator)
+            ChauffageNbPersonne = .numChauffageNbPers.Value
+            ChauffageCout = MonCDbl(.txtChauffageCout.Text, DecimalSeparator)
+            ClimSetPoint = .numClimTempSet.Value
+            ClimEfficacite = .numClimEfficacite.Value / 100
+            ClimMaxPower = MonCDbl(.txtClimMaxPower.Text, DecimalSeparator)
+            ClimCout = MonCDbl(.txtClimCout.Text, DecimalSeparator)
+            EchangeurDebit = MonCDbl(.txtEchangeurDebit.Text, DecimalSeparator)
+            EchangeurEfficacite = .numEchangeEfficacite.Value / 100
+            FuitesDebit = MonCDbl(.txtFuites.Text, DecimalSeparator)
+            VolumeInterieur = MonCDbl(.txtVolumeInterieur.Text, DecimalSeparator)
+            VolumeBeton = MonCDbl(.txtVolumeBeton.Text, DecimalSeparator)
+            VolumeEau = MonCDbl(.txtVolumeEau.Text, DecimalSeparator)
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' One row per surface, its Tag the index in Surface: rows whose Tag is past NbSurface go and
+    ''' new surfaces get a row. The first selected surface's values go into the detail fields.
+    ''' </summary>
+    Public Sub MiseAJourChampsSurface()
+        Remplissage = True
+        For I = ListView1.Items.Count - 1 To 0 Step -1
+            If ListView1.Items(I).Tag >= NbSurface Then ListView1.Items.RemoveAt(I)
+        Next
+        For I = ListView1.Items.Count To NbSurface - 1
+            ListView1.Items.Add(New ListViewItem(New String() {Surface(I).Nom, "", "", ""})).Tag = I
+        Next
+        For Each Item As ListViewItem In ListView1.Items
+            Item.Text = Surface(Item.Tag).Nom
+            Item.ImageIndex = Surface(Item.Tag).Type
+            Item.SubItems(1).Text = Str(CInt(Surface(Item.Tag).PerteConduction))
+            Item.SubItems(2).Text = Str(CInt(Surface(Item.Tag).PerteRadiative))
+            Item.SubItems(3).Text = Str(CInt(Surface(Item.Tag).GainSolaire))
+        Next
+        If ListView1.SelectedItems.Count > 0 Then
+            With Surface(ListView1.SelectedItems(0).Tag)
+                txtNomt.Text = .Nom
+                cbType.SelectedIndex = .Type
+                txtSuperficie.Text = .Superficie
+                numOrientation.Value = .Orientation
+                numInclinaison.Value = .Inclinaison
+                numDifTempInt.Value = .DiffTempInt
+                txtRSI.Text = .RSI
+                tbTransparence.Value = .Transparence * 100
+                tbEmissivite.Value = .Emissivite * 100
+                txtGrandeurVertical.Text = .GrandeurVerticale
+                txtAuventHauteur.Text = .AuventHauteur
+                txtAuventProfondeur.Text = .AuventProfondeur
+                tbAuventTransparence.Value = .AuventTransparence * 100
+                gbFenetre.Visible = (.Type = cSurface.EnumTypeSurface.Fenetre Or .Type = cSurface.EnumTypeSurface.Puit)
+            End With
+            ' Only a white back colour marks a value the user has changed since.
+            numOrientation.BackColor = SystemColors.Window
+            numInclinaison.BackColor = SystemColors.Window
+            numDifTempInt.BackColor = SystemColors.Window
+        End If
+        Remplissage = False
+    End Sub
 
 End Class

@@ -1,4 +1,3 @@
-Imports System.Globalization.NumberStyles
 Imports System.Globalization.NumberFormatInfo
 Imports System.Math
 
@@ -242,6 +241,8 @@ Partial Public Class Form1
 
 
         Dim SecondeSimule As Integer = 0
+        ' The day modes plot one point a minute; the annual mode sets its own span below.
+        MOYENNE_SPAN = 1440
 
         If e.Argument = 0 Then 'Mode Temps réel
 
@@ -498,4 +499,44 @@ Partial Public Class Form1
         Application.Exit()
     End Sub
 
+
+    ''' <summary>
+    ''' Départ starts a run of the selected tab; while a run goes on the same button pauses and
+    ''' resumes it.
+    ''' </summary>
+    Private Sub btnDepart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDepart.Click
+        If BackgroundWorker1.IsBusy Then
+            SimEnPause = Not SimEnPause
+            btnDepart.Text = IIf(SimEnPause, "Reprendre", "Pause")
+            Exit Sub
+        End If
+        MiseAJourParametresSimulation()
+        If tcSimulation.SelectedIndex = 0 Then SimTempExt = SimFixeTempExt
+        ResetSimulation()
+        SimEnPause = False
+        btnDepart.Text = "Pause"
+        Timer2.Enabled = True
+        BackgroundWorker1.RunWorkerAsync(tcSimulation.SelectedIndex)
+    End Sub
+
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
+        MiseAJourChampSim()
+    End Sub
+
+    Private Sub OuvrirToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OuvrirToolStripMenuItem1.Click
+        If FermeProjet(sender, e) = MsgBoxResult.Cancel Then Exit Sub
+        Dim dlg As New OpenFileDialog()
+        dlg.DefaultExt = "par"
+        dlg.Filter = "Fichier de Paramètres (*.par)|*.par"
+        dlg.RestoreDirectory = True
+        If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            HouseNameFile = dlg.FileName
+            OuvreParametres()
+            ' The weather data is read again on the next annual run.
+            DateAnnuelleChangee = True
+            MiseAJourChampsSimulation()
+            MiseAJourChampsSurface()
+            Me.Text = "HouseSim | Simulateur de maison éco-énergétique | " & HouseNameFile
+        End If
+    End Sub
 End Class

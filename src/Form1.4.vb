@@ -5,19 +5,19 @@ Imports HouseSim.Formules_variables
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub dtA_DateDebut_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtA_DateDebut_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtA_DateDebut.Leave
         ' Only the dates are compared, so the time of day never triggers this. A start later than
         ' the end drags the end forward to it.
         If dtA_DateDebut.Value.Date > dtA_DateFin.Value.Date Then dtA_DateFin.Value = dtA_DateDebut.Value
     End Sub
 
-    Private Sub dtA_DateFin_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtA_DateFin_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtA_DateFin.Leave
         ' This mirrors the start rule: an end earlier than the start pulls the start back to it,
         ' so start never follows end.
         If dtA_DateDebut.Value.Date > dtA_DateFin.Value.Date Then dtA_DateDebut.Value = dtA_DateFin.Value
     End Sub
 
-    Private Sub btnParcourir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnParcourir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnParcourir.Click
         Dim fileDonneesMeteo As New OpenFileDialog
         fileDonneesMeteo.DefaultExt = "wy2"
         ' The dialog opens on the file already chosen.
@@ -30,16 +30,16 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub dtA_DateDebut_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtA_DateDebut_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtA_DateDebut.ValueChanged
         ' This marks the date range as changed. Nothing in this form clears the flag.
         DateAnnuelleChangee = True
     End Sub
 
-    Private Sub dtA_DateFin_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtA_DateFin_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtA_DateFin.ValueChanged
         DateAnnuelleChangee = True
     End Sub
 
-    Private Sub tcSimulation_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tcSimulation_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tcSimulation.SelectedIndexChanged
         If tcSimulation.SelectedIndex = 0 Then
             ' Value is an Integer, but "/" in VB always yields a Double, so 75 gives 0.75, not 0.
             ' Tabs other than 0 and 1 leave SimSoleilEnsoleillement unchanged.
@@ -117,7 +117,7 @@ Partial Public Class Form1
     ''' keystroke. A "-" can still land anywhere, so text such as "1-2" is left for the Try blocks
     ''' in the Leave handlers to reject.
     ''' </summary>
-    Public Sub FiltreZoneNumerique(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtRSI.KeyPress, txtAuventProfondeur.KeyPress, txtAuventHauteur.KeyPress, txtGrandeurVertical.KeyPress
+    Public Sub FiltreZoneNumerique(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtRSI.KeyPress, txtSuperficie.KeyPress, txtAuventProfondeur.KeyPress, txtAuventHauteur.KeyPress, txtGrandeurVertical.KeyPress
         If e.KeyChar = "." Or e.KeyChar = "," Then
             e.KeyChar = DecimalSeparator
         ElseIf e.KeyChar = vbBack Or e.KeyChar = "-" Then
@@ -126,13 +126,13 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub numOrientation_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub numOrientation_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numOrientation.ValueChanged
         ' The white colour set here is what numOrientation_Leave checks before writing. sender is
         ' late-bound, so BackColor is resolved at run time.
         sender.backcolor = Color.White
     End Sub
 
-    Private Sub numOrientation_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub numOrientation_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numOrientation.Leave
         ' Any value of 360 or more becomes 0, not a remainder: 370 turns into 0, not 10.
         If numOrientation.Value >= 360 Then numOrientation.Value = 0
         ' Only a white back colour marks the value as edited. With any other colour, leaving the
@@ -166,7 +166,7 @@ Partial Public Class Form1
         lbAuventTransparence.Text = Str(tbAuventTransparence.Value) & "%"
     End Sub
 
-    Private Sub numInclinaison_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub numInclinaison_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numInclinaison.ValueChanged
         sender.backcolor = Color.White
     End Sub
 
@@ -187,7 +187,7 @@ Partial Public Class Form1
             End Try
         End If
     End Sub
-    Private Sub txtSuperficie_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtSuperficie_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSuperficie.Leave
         If txtSuperficie.Text <> "" Then
             Try
                 For i = 0 To ListView1.SelectedItems.Count - 1
@@ -198,7 +198,7 @@ Partial Public Class Form1
             End Try
         End If
     End Sub
-    Private Sub numInclinaison_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub numInclinaison_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numInclinaison.Leave
         If sender.backcolor = Color.White Then
             For i = 0 To ListView1.SelectedItems.Count - 1
                 Surface(ListView1.SelectedItems(i).Tag).Inclinaison = numInclinaison.Value
@@ -269,5 +269,73 @@ Partial Public Class Form1
 
     Private Sub tbTransparence_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbTransparence.ValueChanged
         lbTransparence.Text = Str(tbTransparence.Value) & "%"
+    End Sub
+
+    Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
+        If Remplissage Or ListView1.SelectedItems.Count = 0 Then Exit Sub
+        gbSurfaceDetails.Visible = True
+        MiseAJourChampsSurface()
+    End Sub
+
+    Private Sub ListView1_AfterLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.LabelEditEventArgs) Handles ListView1.AfterLabelEdit
+        ' Label is Nothing when the edit is cancelled; the Nom setter refuses an empty name.
+        Surface(ListView1.Items(e.Item).Tag).Nom = e.Label
+    End Sub
+
+    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
+        Dim Restantes As New List(Of cSurface)(Surface.Take(NbSurface))
+        For Each Item As ListViewItem In ListView1.SelectedItems
+            Restantes.Remove(Surface(Item.Tag))
+        Next
+        Do While ListView1.SelectedItems.Count > 0
+            ListView1.Items.Remove(ListView1.SelectedItems(0))
+        Loop
+        ' The rows that stay take the new index of their surface.
+        For Each Item As ListViewItem In ListView1.Items
+            Item.Tag = Restantes.IndexOf(Surface(Item.Tag))
+        Next
+        Surface = Restantes.ToArray()
+        NbSurface = Restantes.Count
+        gbSurfaceDetails.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' A type picked by the user brings that type's default values (the *_DFLT values) into the
+    ''' selected surfaces; not while the fields are being filled from a surface.
+    ''' </summary>
+    Private Sub cbType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbType.SelectedIndexChanged
+        If Remplissage Then Exit Sub
+        Dim Incl, RSI, DiffTemp, Trans, Emiss As Double
+        Dim Vitrage As Boolean = False
+        Select Case cbType.SelectedIndex
+            Case cSurface.EnumTypeSurface.Mur_exterieur
+                Incl = MUR_EXT_INCL_DFLT : RSI = MUR_EXT_RSI_DFLT : DiffTemp = MUR_EXT_DIF_TEMP_INT_DFLT
+            Case cSurface.EnumTypeSurface.Plafond_Vrai_Sous_Sol
+                Incl = MUR_SS_INCL_DFLT : RSI = MUR_SS_RSI_DFLT : DiffTemp = MUR_SS_DIF_TEMP_INT_DFLT
+            Case cSurface.EnumTypeSurface.Fenetre
+                Incl = FEN_INCL_DFLT : RSI = FEN_RSI_DFLT : DiffTemp = FEN_DIF_TEMP_INT_DFLT
+                Trans = FEN_TRANS_DFLT : Emiss = FEN_EMISS_DFLT : Vitrage = True
+            Case cSurface.EnumTypeSurface.Puit
+                Incl = PUIT_INCL_DFLT : RSI = PUIT_RSI_DFLT : DiffTemp = PUIT_DIF_TEMP_INT_DFLT
+                Trans = PUIT_TRANS_DFLT : Emiss = PUIT_EMISS_DFLT : Vitrage = True
+            Case cSurface.EnumTypeSurface.Plafond_Dessus
+                Incl = PD_INCL_DFLT : RSI = PD_RSI_DFLT : DiffTemp = PD_DIF_TEMP_INT_DFLT
+            Case cSurface.EnumTypeSurface.Plafond_Vide_Sanitaire
+                Incl = PL_VS_INCL_DFLT : RSI = PL_VS_RSI_DFLT : DiffTemp = PL_VS_DIF_TEMP_INT_DFLT
+            Case cSurface.EnumTypeSurface.Plancher_Sur_Sol
+                Incl = PL_SS_INCL_DFLT : RSI = PL_SS_RSI_DFLT : DiffTemp = PL_SS_DIF_TEMP_INT_DFLT
+            Case cSurface.EnumTypeSurface.Porte
+                Incl = PORTE_INCL_DFLT : RSI = PORTE_RSI_DFLT : DiffTemp = PORTE_DIF_TEMP_INT_DFLT
+        End Select
+        For i = 0 To ListView1.SelectedItems.Count - 1
+            With Surface(ListView1.SelectedItems(i).Tag)
+                .Type = cbType.SelectedIndex
+                .Inclinaison = Incl
+                .RSI = RSI
+                .DiffTempInt = DiffTemp
+                If Vitrage Then .Transparence = Trans : .Emissivite = Emiss
+            End With
+        Next
+        MiseAJourChampsSurface()
     End Sub
 End Class

@@ -17,7 +17,9 @@ Public Module Formules_variables
     Public Const ENSOLEILLEMENT_DEFAULT As Double = 0.48
     Public Const EFFICACITE_CHAUFFAGE As Integer = 1
     Public Const EFFICACITE_CLIM As Integer = 2
-    Public Declare Sub Sleep Lib "Kernel32.dll" (ByVal dwMillisenconds As Long)
+    Public Sub Sleep(ByVal dwMillisenconds As Long)
+        Threading.Thread.Sleep(CInt(dwMillisenconds))
+    End Sub
     Public COUT_KWH As Double = 0.08
 
     'Variables
@@ -755,8 +757,9 @@ Public Module Formules_variables
                 If DateDebutFichier = Nothing Then
                     DateDebutFichier = JourTemp
                 End If
-                ' JourTemp carries no hour, so every line of a day within the range is kept.
-                If (JourTemp >= SimAnnuelleDateDepart) And (JourTemp <= SimAnnuelleDateFin) Then
+                ' JourTemp carries no hour, so every line of a day from the start day up to the end
+                ' day, which the run does not reach, is kept.
+                If (JourTemp >= SimAnnuelleDateDepart.Date) And (JourTemp < SimAnnuelleDateFin.Date) Then
                     TableauMeteo(Compteur, 0) = Left(Line, 4)
                     Line = Line.Remove(0, 4)
                     TableauMeteo(Compteur, 1) = Left(Line, 4)

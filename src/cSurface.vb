@@ -3,6 +3,17 @@
 ''' get no error. A field that was never set validly keeps its default.
 ''' </summary>
 Public Class cSurface
+    'Types de surface, dans l'ordre de cbType et de ImageList1
+    Public Enum EnumTypeSurface
+        Mur_exterieur
+        Plafond_Vrai_Sous_Sol
+        Fenetre
+        Puit
+        Plafond_Dessus
+        Plafond_Vide_Sanitaire
+        Plancher_Sur_Sol
+        Porte
+    End Enum
     'Propriétés géométriques
     Private pNom As String
     ''' <summary>
