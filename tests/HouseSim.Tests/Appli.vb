@@ -10,19 +10,16 @@ Imports System.Threading
 Friend Module Appli
     Private Fenetre As Form1
     Private Erreur As Exception
+    Private Minuteries As New List(Of System.Windows.Forms.Timer)
 
     Public Function F() As Form1
         If Fenetre Is Nothing Then
             Dim Pret As New ManualResetEvent(False)
             Dim Fil As New Thread(Sub()
-                                      Try
                                       AddHandler Application.ThreadException, Sub(s, e) Erreur = e.Exception
                                       Fenetre = HouseSim.My.MyProject.Forms.Form1
                                       AddHandler Fenetre.Shown, Sub() Pret.Set()
                                       Application.Run(Fenetre)
-                                      Catch ex As Exception
-                                      Console.WriteLine("FIL " & ex.ToString)
-                                      End Try
                                   End Sub)
             Fil.IsBackground = True
             Fil.SetApartmentState(ApartmentState.STA)
@@ -43,9 +40,13 @@ Friend Module Appli
         Return CType(F.Invoke(Fonction), T)
     End Function
 
-    ''' <summary>A new project, as Fichier > Nouveau leaves it.</summary>
+    ''' <summary>A new project, as Fichier > Nouveau leaves it; answers an earlier test did not use are dropped.</summary>
     Public Sub NouveauProjet()
-        Faire(Sub() F.InitialiseProjet())
+        Faire(Sub()
+                  Minuteries.ForEach(Sub(M) M.Dispose())
+                  Minuteries.Clear()
+                  F.InitialiseProjet()
+              End Sub)
     End Sub
 
     ''' <summary>Raises a control's event as the user's action would (OnLeave, OnKeyPress...).</summary>
@@ -54,45 +55,48 @@ Friend Module Appli
     End Sub
 
     ''' <summary>
-    ''' Must be called on the window's thread just before the action that opens a dialog: the first
-    ''' dialog that opens is handed to Reponse, and the returned list gets its message text.
+    ''' Called on the window's thread just before the action that opens dialogs: each dialog that
+    ''' opens is handed to the next answer, and the returned list gets its message or title.
     ''' </summary>
-    Public Function Repondre(ByVal Reponse As Action(Of Form)) As List(Of String)
+    Public Function Repondre(ParamArray Reponses() As Action(Of Form)) As List(Of String)
         Dim Vus As New List(Of String)
+        Dim Traites As New List(Of Form)
         Dim Minuterie As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler Minuterie.Tick, Sub()
                                        For Each Dialogue As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                           If Dialogue IsNot Fenetre AndAlso Dialogue.Visible AndAlso Dialogue.Modal Then
-                                               Minuterie.Stop()
+                                           If Dialogue IsNot Fenetre AndAlso Dialogue.Visible AndAlso Dialogue.Modal AndAlso Not Traites.Contains(Dialogue) Then
+                                               Traites.Add(Dialogue)
                                                Dim Texte = Dialogue.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                                                Vus.Add(If(Texte Is Nothing, Dialogue.Text, CStr(Texte.GetValue(Dialogue))))
-                                               Reponse(Dialogue)
+                                               If Vus.Count = Reponses.Length Then Minuterie.Stop()
+                                               Reponses(Vus.Count - 1)(Dialogue)
                                                Exit For
                                            End If
                                        Next
                                    End Sub
+        Minuteries.Add(Minuterie)
         Minuterie.Start()
         Return Vus
     End Function
 
-    ''' <summary>Answers a message box with the given button.</summary>
-    Public Function Bouton(ByVal Resultat As DialogResult) As List(Of String)
-        Return Repondre(Sub(Dialogue) Dialogue.DialogResult = Resultat)
+    ''' <summary>Answers a message box with one of its buttons.</summary>
+    Public Function Clic(ByVal Resultat As DialogResult) As Action(Of Form)
+        Return Sub(Dialogue) Dialogue.DialogResult = Resultat
     End Function
 
-    ''' <summary>Answers a file dialog with the given path.</summary>
-    Public Function Fichier(ByVal Chemin As String) As List(Of String)
-        Return Repondre(Sub(Dialogue)
-                            Dim Controles As New List(Of Control)
-                            Dim Pile As New Stack(Of Control)({Dialogue})
-                            Do While Pile.Count > 0
-                                Dim C = Pile.Pop()
-                                Controles.Add(C)
-                                For Each Enfant As Control In C.Controls : Pile.Push(Enfant) : Next
-                            Loop
-                            Controles.OfType(Of ComboBox).First(Function(C) C.GetType() Is GetType(ComboBox) AndAlso C.DropDownStyle = ComboBoxStyle.DropDown).Text = Chemin
-                            Controles.OfType(Of Button).First(Function(C) C.Text = "Save" Or C.Text = "Open").PerformClick()
-                        End Sub)
+    ''' <summary>Answers a file dialog with this path.</summary>
+    Public Function Chemin(ByVal Fichier As String) As Action(Of Form)
+        Return Sub(Dialogue)
+                   Dim Controles As New List(Of Control)
+                   Dim Pile As New Stack(Of Control)({Dialogue})
+                   Do While Pile.Count > 0
+                       Dim C = Pile.Pop()
+                       Controles.Add(C)
+                       For Each Enfant As Control In C.Controls : Pile.Push(Enfant) : Next
+                   Loop
+                   Controles.OfType(Of ComboBox).First(Function(C) C.GetType() Is GetType(ComboBox) AndAlso C.DropDownStyle = ComboBoxStyle.DropDown).Text = Fichier
+                   Controles.OfType(Of Button).First(Function(C) C.Text = "Save" Or C.Text = "Open").PerformClick()
+               End Sub
     End Function
 
     ''' <summary>Waits, while the window's thread runs, until the condition holds (at most a minute).</summary>

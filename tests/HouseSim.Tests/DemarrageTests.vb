@@ -55,6 +55,7 @@ Public Class DemarrageTests
 
     <Fact>
     Public Sub AProposSAfficheEtSeFerme()
+        NouveauProjet()
         Dim Vus As List(Of String) = Nothing
         Faire(Sub()
                   Vus = Repondre(Sub(D) CType(D, About).btnOK.PerformClick())

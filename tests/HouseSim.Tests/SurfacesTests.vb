@@ -123,7 +123,7 @@ Public Class SurfacesTests
         Faire(Sub()
                   Choisir(0)
                   Saisir(F.txtSuperficie, "4")
-                  Messages = Bouton(DialogResult.OK)
+                  Messages = Repondre(Clic(DialogResult.OK))
                   Saisir(F.txtSuperficie, "1-2")
               End Sub)
         Assert.Equal({"La valeur n'est pas valide "}, Messages)
