@@ -7,6 +7,7 @@ Partial Public Class Form1
         '----------------------------------------
 
         NbSurface = 0
+        DegagerLesChiffres(Me)
 
         'Initialisation du séparateur des décimales
         DecimalSeparator = CChar(System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)

@@ -90,7 +90,7 @@ Partial Public Class Form1
         btnDepart.Text = "Départ"
     End Sub
 
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize, Me.Shown
 
         Dim MinWith As Integer = 285
         Dim MaxWith As Integer = 350

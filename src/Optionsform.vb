@@ -19,6 +19,7 @@ Public Class OptionsForm
         ' The city list is read only once, so the combo box never gets it twice.
         If FirstTime Then
             FirstTime = False
+            DegagerLesChiffres(Me)
             ' If the file is missing or unreadable, the error is ignored and the list stays empty.
             Try
                 Dim objReader As StreamReader = File.OpenText("cities100000.txt")
