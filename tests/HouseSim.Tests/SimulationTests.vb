@@ -48,13 +48,15 @@ Public Class SimulationTests
         NouveauProjet()
         Dim Lus As New List(Of String)
         Faire(Sub()
+                  ' The project's site, as the options set it: at 60° N the summer noon sun is at 53.4°.
+                  Latitude = 60
                   F.dtHF_Moment.Value = New DateTime(2026, 6, 21, 12, 0, 0)
                   Lus.AddRange({F.txtCS_Azimut.Text, F.txtCS_Altitude.Text, F.txtCS_Rayonnement.Text})
                   F.dtHF_Moment.Value = New DateTime(2026, 6, 21, 0, 0, 0)
                   Lus.AddRange({F.txtCS_Altitude.Text, F.txtCS_Rayonnement.Text})
               End Sub)
         Assert.InRange(CDbl(Lus(0)), 178, 182)
-        Assert.InRange(CDbl(Lus(1)), 67, 69)
+        Assert.InRange(CDbl(Lus(1)), 52.5, 54.5)
         Assert.InRange(CDbl(Lus(2)), 700, 1000)
         Assert.True(CDbl(Lus(3)) < 0)
         Assert.Equal("0", Lus(4))
