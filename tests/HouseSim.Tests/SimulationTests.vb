@@ -102,6 +102,21 @@ Public Class SimulationTests
     End Sub
 
     <Fact>
+    Public Sub UnChiffreTapeDansUneBoiteANombreEstPrisParLaSimulation()
+        Maison()
+        ' Typed as one keystroke into the spin box's text box, then the box is left.
+        Faire(Sub()
+                  F.tcSimulation.SelectedIndex = 1
+                  F.numJ_TempExtMax.Value = 0
+                  F.numJ_TempExtMax.Controls(0).Text = "5"
+                  Declencher(F.numJ_TempExtMax, "OnLostFocus", EventArgs.Empty)
+              End Sub)
+        Depart(1)
+        AttendreLaFin()
+        Assert.Equal(500, TableauValeur(6, 720))
+    End Sub
+
+    <Fact>
     Public Sub ChauffageEtClimatisationCompensentLesPertesSelonLeurEfficaciteEtLeurMaximum()
         Maison()
         ' Heating covers the loss, divided by its efficiency, and the inside stays at the set point.
