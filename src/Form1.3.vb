@@ -259,7 +259,7 @@ Partial Public Class Form1
 
         ElseIf e.Argument = 2 Then 'Mode Annuel
 
-            ' The weather file is reread only after the dates change. If reading fails,
+            ' The weather file is reread only after the dates or the file change. If reading fails,
             ' cancellation is requested, so the loop below never runs.
             If DateAnnuelleChangee Then : If LitDonneeMeteo() Then : DateAnnuelleChangee = False : Else : BackgroundWorker1.CancelAsync() : End If : End If
             SimInterval = 1 / 24 / 60 '1 minute
@@ -397,8 +397,9 @@ Partial Public Class Form1
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         ' This runs when the worker ends on its own as well as when it is cancelled, so both paths
-        ' end with the same refresh and button reset.
+        ' end with the same refresh and button reset; a run that failed then says why.
         btnArret_Click(sender, e)
+        If e.Error IsNot Nothing Then MsgBox("Erreur lors de la simulation : " + e.Error.ToString, MsgBoxStyle.Critical)
     End Sub
 
 
@@ -531,7 +532,8 @@ Partial Public Class Form1
         dlg.RestoreDirectory = True
         If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
             HouseNameFile = dlg.FileName
-            OuvreParametres()
+            ' A file that cannot be read leaves a new project, not half of one.
+            If Not OuvreParametres() Then InitialiseProjet() : Exit Sub
             ' The weather data is read again on the next annual run.
             DateAnnuelleChangee = True
             MiseAJourChampsSimulation()

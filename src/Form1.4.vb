@@ -27,6 +27,7 @@ Partial Public Class Form1
         If fileDonneesMeteo.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             SimAnnuelleDonneesMeteo = fileDonneesMeteo.FileName
             txtA_DonneesMeteo.Text = SimAnnuelleDonneesMeteo
+            DateAnnuelleChangee = True
         End If
     End Sub
 

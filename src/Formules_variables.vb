@@ -5,7 +5,7 @@ Public Module Formules_variables
     Public Const CAPACITE_MASSIQUE_AIR As Double = 710      'J/KgC
     Public Const MASSE_VOLUMIQUE_BETON As Double = 2400        'kg/m3
     Public Const CAPACITE_MASSIQUE_BETON As Double = 880    'J/KgC
-    Public Const MASSE_VOLUMIQUE_EAU As Double = 1          'kg/m3
+    Public Const MASSE_VOLUMIQUE_EAU As Double = 1000       'kg/m3
     Public Const CAPACITE_MASSIQUE_EAU As Double = 4186     'J/KgC
     Public Const CONST_STEPHAN_BOLTZMANN As Double = 0.0000000567    'W/m2K4
     Public Const CONST_DEGRE_KELVIN As Double = 273.15     'degré Kelvin
@@ -591,10 +591,10 @@ Public Module Formules_variables
     ''' <summary>
     ''' Positional reader: each value is taken from the line after its label, and the labels
     ''' themselves are never checked except in the three optional blocks. Any change to the write
-    ''' order in SauveParametres must be mirrored here.
+    ''' order in SauveParametres must be mirrored here. Returns False when the file could not be read.
     ''' </summary>
-    Public Sub OuvreParametres()
-        Dim FS As IO.StreamReader
+    Public Function OuvreParametres() As Boolean
+        Dim FS As IO.StreamReader = Nothing
         Dim i As Integer
         Try
             FS = New IO.StreamReader(HouseNameFile)
@@ -711,10 +711,13 @@ Public Module Formules_variables
                 Surface(i).Emissivite = MonCDbl(FS.ReadLine, DecimalSeparator)
             Next
             FS.Close()
+            Return True
         Catch ex As Exception
+            If FS IsNot Nothing Then FS.Close()
             MsgBox("Erreur lors de l'ouverture du fichier : " + ex.ToString)
+            Return False
         End Try
-    End Sub
+    End Function
     ''' <summary>
     ''' Returns False when any error is raised or when the file holds fewer rows than hours in the
     ''' requested span.
@@ -725,12 +728,12 @@ Public Module Formules_variables
         'Compteur nb de donnée de type champ de donnée
         Dim JourTemp, DateDebutFichier, DateFinFichier As DateTime
         Dim SortiePrincipale As Boolean
+        Dim FS As IO.StreamReader = Nothing
 
         DateDebutFichier = New DateTime
         DateFinFichier = New DateTime
         Try
             Dim Compteur As Integer
-            Dim FS As IO.StreamReader
 
             FS = New IO.StreamReader(SimAnnuelleDonneesMeteo)
 
@@ -792,6 +795,7 @@ Public Module Formules_variables
                 SortiePrincipale = True
             End If
         Catch ex As Exception
+            If FS IsNot Nothing Then FS.Close()
             MsgBox("Erreur lors de l'ouverture du fichier météo : " + ex.ToString)
             SortiePrincipale = False
         End Try

@@ -34,18 +34,17 @@ Public Class ListViewItemComparer
                              DirectCast(x, ListViewItem).SubItems(col).Text, True)
             End If
         Else
-            ' Text CInt cannot convert throws here; the empty Catch leaves returnVal at 0, so such
-            ' rows count as equal.
+            ' Val reads an empty or non-numeric cell as 0, so every row has a number to compare.
             Try
                 ' The sort column is a numeric column.
                 If sortOrder = sortOrder.Ascending Then
-                    returnVal = CInt(DirectCast(x, ListViewItem).SubItems(col).Text) - _
-                                CInt(DirectCast(y, ListViewItem).SubItems(col).Text)
+                    returnVal = Val(DirectCast(x, ListViewItem).SubItems(col).Text).CompareTo( _
+                                Val(DirectCast(y, ListViewItem).SubItems(col).Text))
                 Else
-                    ' Descending swaps the operands; for x = 3, y = 5 this gives 2, placing x
+                    ' Descending swaps the operands; for x = 3, y = 5 this gives 1, placing x
                     ' after y.
-                    returnVal = CInt(DirectCast(y, ListViewItem).SubItems(col).Text) - _
-                                CInt(DirectCast(x, ListViewItem).SubItems(col).Text)
+                    returnVal = Val(DirectCast(y, ListViewItem).SubItems(col).Text).CompareTo( _
+                                Val(DirectCast(x, ListViewItem).SubItems(col).Text))
                 End If
             Catch
             End Try

@@ -154,12 +154,25 @@ Public Class SimulationTests
         Assert.Equal({-50, 50}, {TableauValeur(6, 0), TableauValeur(6, 1439)})
         Assert.Equal({"Énergie en kWh", "Jours ->"}, Lire(Function() {F.lbLegendeEnergie.Text, F.LegendeX.Text}))
         Assert.True(SimEnergieChauffage > 0)
+        ' Another file chosen for the same dates is the one read.
+        Dim Autre = Meteo(3, Function(H) 70)
+        Faire(Sub()
+                  Repondre(Chemin(Autre))
+                  F.btnParcourir.PerformClick()
+              End Sub)
+        Depart(2)
+        AttendreLaFin()
+        Assert.Equal(70, TableauValeur(6, 0))
+        ' A day run after it plots its minutes one to one again.
+        Journee(-10, 0)
+        Assert.Equal(1440, MOYENNE_SPAN)
     End Sub
 
     <Fact>
     Public Sub AnnuelleDe95JoursOuPlusTraceLaMoyenneDeChaqueJour()
         NouveauProjet()
-        Dim Fichier = Meteo(100, Function(H) If(H Mod 2 = 0, 0, 100))
+        ' The file also holds the end day, which the run does not reach.
+        Dim Fichier = Meteo(101, Function(H) If(H Mod 2 = 0, 0, 100))
         Faire(Sub()
                   F.txtA_DonneesMeteo.Text = Fichier
                   F.dtA_DateDebut.Value = New DateTime(2026, 1, 1)
@@ -187,5 +200,14 @@ Public Class SimulationTests
         AttendreLaFin()
         Assert.Equal("Le fichier Météo ne contient pas l'intervale de date demandée, veuillez choisir une date entre " & New DateTime(2026, 1, 1).ToString & " et " & New DateTime(2026, 1, 3).ToString, Messages.Single())
         Assert.Equal(0, PointeurIn)
+        ' A run that fails on its way says so.
+        Faire(Sub()
+                  F.dtA_DateDebut.Value = New DateTime(2026, 1, 2) : F.dtA_DateFin.Value = New DateTime(2026, 1, 2)
+                  Messages = Repondre(Clic(DialogResult.OK))
+              End Sub)
+        Depart(2)
+        AttendreLaFin()
+        Attendre(Function() Messages.Count = 1)
+        Assert.StartsWith("Erreur lors de la simulation", Messages.Single())
     End Sub
 End Class

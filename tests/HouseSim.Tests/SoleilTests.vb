@@ -1,4 +1,4 @@
-''' <summary>The rules the runs rest on: sun position, radiation, solar gain, the day's temperature.</summary>
+''' <summary>The rules the runs rest on: sun position, radiation, solar gain, the day's temperature, the inside's rise.</summary>
 Public Class SoleilTests
 
     <Fact>
@@ -51,5 +51,12 @@ Public Class SoleilTests
         Assert.Equal(5.0, CalculTempExtModeJour(0, 15, 5), 6)
         Assert.Equal(10.0, CalculTempExtModeJour(0.25, 15, 5), 6)
         Assert.Equal(15.0, CalculTempExtModeJour(0.5, 15, 5), 6)
+    End Sub
+
+    <Fact>
+    Public Sub UnKWhChauffeLAirLeBetonEtLEauSelonLeurMasse()
+        VolumeInterieur = 300 : VolumeBeton = 0 : VolumeEau = 1
+        ' 1 kW for an hour is 3.6 MJ; a cubic metre of water is 1000 kg at 4186 J/kg°C.
+        Assert.Equal(3600000 / (300 * 1.185 * 710 + 1000 * 4186), CalculHausseTemp(1, 1 / 24), 6)
     End Sub
 End Class

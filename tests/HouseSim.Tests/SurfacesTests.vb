@@ -112,7 +112,10 @@ Public Class SurfacesTests
         Dim Ligne = Function(Chiffre As String) New ListViewItem({"x", Chiffre})
         Assert.True(New ListViewItemComparer(1, SortOrder.Ascending).Compare(Ligne(" 9"), Ligne(" 10")) < 0)
         Assert.True(New ListViewItemComparer(1, SortOrder.Descending).Compare(Ligne(" 9"), Ligne(" 10")) > 0)
-        Assert.Equal(0, New ListViewItemComparer(1).Compare(Ligne("?"), Ligne(" 10")))
+        ' An empty cell counts as 0, and far apart numbers keep their order.
+        Assert.True(New ListViewItemComparer(1).Compare(Ligne(""), Ligne(" 10")) < 0)
+        Assert.True(New ListViewItemComparer(1).Compare(Ligne("-5"), Ligne("")) < 0)
+        Assert.True(New ListViewItemComparer(1).Compare(Ligne(" 2000000000"), Ligne("-2000000000")) > 0)
         Assert.True(New ListViewItemComparer(0).Compare(New ListViewItem("abc"), New ListViewItem("ABD")) < 0)
     End Sub
 
