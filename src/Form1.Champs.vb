@@ -72,7 +72,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
 
         ' ReDim Preserve keeps the existing surfaces and grows the array to NbSurface + 1 slots,
         ' so the new surface goes in index NbSurface. With two surfaces (indices 0 and 1), the
@@ -127,7 +127,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub tbHF_Ensoleillement_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbSimSoleilEnsoleillement.Scroll
+    Private Sub tbSimSoleilEnsoleillement_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbSimSoleilEnsoleillement.Scroll
 
         'Actualisation de l'ensoleillement dès qu'il est modifié
         SimSoleilEnsoleillement = tbSimSoleilEnsoleillement.Value / 100

@@ -92,28 +92,28 @@ Partial Public Class Form1
 
     Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize, Me.Shown
 
-        Dim MinWith As Integer = 285
-        Dim MaxWith As Integer = 350
+        Dim MinWidth As Integer = 285
+        Dim MaxWidth As Integer = 350
         gbSimulation.Top = Me.Height - gbSimulation.Height - 30
         If Me.Width > gbSurfaces.Width + gbSimulation.Width + 10 Then
             ' The panel takes half of the width beyond the simulation box plus the minimum.
             ' Example: with a form 1000 wide and a simulation box 400 wide, the result is 432.5,
             ' which is clamped to 350.
-            gbSurfaces.Width = ((Me.Width - (gbSimulation.Width + MinWith) - 20) / 2) + MinWith
-            If gbSurfaces.Width < MinWith Then
-                gbSurfaces.Width = MinWith
-            ElseIf gbSurfaces.Width > MaxWith Then
-                gbSurfaces.Width = MaxWith
+            gbSurfaces.Width = ((Me.Width - (gbSimulation.Width + MinWidth) - 20) / 2) + MinWidth
+            If gbSurfaces.Width < MinWidth Then
+                gbSurfaces.Width = MinWidth
+            ElseIf gbSurfaces.Width > MaxWidth Then
+                gbSurfaces.Width = MaxWidth
             End If
             gbSurfaces.Height = Me.Height - 55
         ElseIf Me.Width >= 721 Then
-            gbSurfaces.Width = MinWith
+            gbSurfaces.Width = MinWidth
             gbSurfaces.Height = gbSimulation.Top - 25
         ElseIf Me.Width < 690 Then
             ' Below 690 the form is forced back to 721. Between 690 and 721 the current panel
             ' width is kept.
             Me.Width = 721
-            gbSurfaces.Width = MinWith
+            gbSurfaces.Width = MinWidth
             gbSurfaces.Height = gbSimulation.Top - 25
         End If
         gbSurfaces.Left = Me.Width - gbSurfaces.Width - 20

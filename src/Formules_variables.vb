@@ -17,8 +17,8 @@ Public Module Formules_variables
     Public Const ENSOLEILLEMENT_DEFAULT As Double = 0.48
     Public Const EFFICACITE_CHAUFFAGE As Integer = 1
     Public Const EFFICACITE_CLIM As Integer = 2
-    Public Sub Sleep(ByVal dwMillisenconds As Long)
-        Threading.Thread.Sleep(CInt(dwMillisenconds))
+    Public Sub Sleep(ByVal Millisecondes As Integer)
+        Threading.Thread.Sleep(Millisecondes)
     End Sub
     Public COUT_KWH As Double = 0.08
 
@@ -242,7 +242,7 @@ Public Module Formules_variables
     ''' Returns the solar gain in watts for the surface whose index is NumSurface, using the Sim sun
     ''' globals set beforehand.
     ''' </summary>
-    Public Function CalculGainSolaire(ByRef NumSurface As Object) As Double
+    Public Function CalculGainSolaire(ByVal NumSurface As Integer) As Double
         'Source : Logiciel Rayon
         Dim dRadian, AuventProf As Double
         'Angle de radian
