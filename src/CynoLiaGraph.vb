@@ -31,8 +31,8 @@ Partial Public Class CynoLiaGraph
     ''' A grid count of N uses N - 1 labels, indices 0 to N - 2. The default of 10 gives 9 labels
     ''' per axis.
     ''' </summary>
-    Private CynoLiaGraph_XGridNumber As Integer = NB_COURBE_MAX
-    Private CynoLiaGraph_YGridNumber As Integer = NB_COURBE_MAX
+    Private CynoLiaGraph_XGridNumber As Integer = 10
+    Private CynoLiaGraph_YGridNumber As Integer = 10
     Public Property YMin() As Double
         Get
             YMin = CynoLiaGraph_YMin
@@ -236,7 +236,7 @@ Partial Public Class CynoLiaGraph
     Public Sub SetRange(ByVal XSize As Integer, ByVal YMin As Double, ByVal YMax As Double)
         ' Unlike the XSize property, this only accepts 10 or more, and it does not call Init, so
         ' points are kept.
-        If XSize >= NB_COURBE_MAX Then
+        If XSize >= 10 Then
             CynoLiaGraph_XSize = XSize
         End If
         If YMax > YMin Then

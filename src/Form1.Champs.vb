@@ -13,7 +13,7 @@ Partial Public Class Form1
         DecimalSeparator = CChar(System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
 
         'Titre de la fenêtre
-        HouseNameFile = "Nouveau Projet.par"
+        HouseNameFile = HOUSE_FILE_DEFAULT_NAME
         ' This title format is repeated after Save As. Keep both in the same form.
         Me.Text = "HouseSim | Simulateur de maison éco-énergétique | " & HouseNameFile
 
@@ -38,8 +38,6 @@ Partial Public Class Form1
 
         'paramétrer le graph
         Graph1.XGridNumber = 12
-        Graph1.YGridNumber = 10
-        Graph1.YGridNumber = 10
         Graph1.YGridNumber = 10
         Graph1.YMin = -30
         Graph1.YMax = 30

@@ -5,7 +5,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Public Sub MiseAJourChampSim()
-        Dim I, I2, I3, I4, I5 As Integer
+        Dim I, I2 As Integer
         ' SimDuree is zero until the first step completes. Meanwhile the label shows a loading
         ' message that gains one dot per call.
         If SimDuree = 0 Then
@@ -141,8 +141,8 @@ Partial Public Class Form1
         TableauValeur(5, PointeurIn) = SimPuissanceClim * 100
         TableauValeur(6, PointeurIn) = SimTempExt * 100
         TableauValeur(7, PointeurIn) = SimTempInt * 100
-        ' The index stops at 1500, so any later point is written into that same slot.
-        If PointeurIn < 1500 Then PointeurIn += 1
+        ' The index stops at TABLEAU_SIZE, so any later point is written into that same slot.
+        If PointeurIn < TABLEAU_SIZE Then PointeurIn += 1
     End Sub
 
     Public Sub AddPointGraphModeAnnuelle()
@@ -154,11 +154,11 @@ Partial Public Class Form1
         TableauValeur(6, PointeurIn) = SimTempExtMoyenne * 10
 
         TableauValeur(7, PointeurIn) = SimTempIntMoyenne * 10
-        If PointeurIn < 1500 Then PointeurIn += 1
+        If PointeurIn < TABLEAU_SIZE Then PointeurIn += 1
     End Sub
 
     Public Sub ResetSimulation()
-        Dim I, I2 As Integer
+        Dim I As Integer
         Graph1.Init()
         PointeurOut = 0 : PointeurIn = 0
         For I = 0 To NbSurface - 1
@@ -345,15 +345,13 @@ Partial Public Class Form1
                 If e.Argument = 0 Then
                     ' In real-time mode each step is one simulated second, so a point is added
                     ' every 60 steps, one per simulated minute.
-                    If SecondeSimule Mod 60 = 0 Then : AddPointGraphModeJour()
-                    End If
+                    If SecondeSimule Mod 60 = 0 Then AddPointGraphModeJour()
                     Sleep(1)
                 ElseIf e.Argument = 1 Then
                     AddPointGraphModeJour()
                     ' Day mode stops on its own after 1440 one-minute steps. Real-time mode only
                     ' stops on cancellation.
-                    If SecondeSimule / 1440 >= SimDureeTotal Then : Exit Sub
-                    End If
+                    If SecondeSimule / 1440 >= SimDureeTotal Then Exit Sub
                 ElseIf e.Argument = 2 Then
                     SimPuissanceConductionMoyenne += SimPuissanceConductionTotal
                     SimPuissanceRadiativeMoyenne += SimPuissanceRadiativeTotal
@@ -386,8 +384,7 @@ Partial Public Class Form1
                         SimTempIntMoyenne = 0
                     End If
 
-                    If SecondeSimule >= SimDureeTotal * 1440 Then : Exit Sub
-                    End If
+                    If SecondeSimule >= SimDureeTotal * 1440 Then Exit Sub
                 End If
             Else : Sleep(100)
             End If
@@ -404,16 +401,14 @@ Partial Public Class Form1
 
 
     Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Dim Rep As MsgBoxResult
-        Rep = FermeProjet(sender, e)
-        If Rep = MsgBoxResult.Cancel Then : e.Cancel = True : End If
+        If FermeProjet(sender, e) = MsgBoxResult.Cancel Then e.Cancel = True
 
     End Sub
 
     Private Sub EnregistrerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnregistrerToolStripMenuItem1.Click
 
         ' A project still using the default name has no file yet, so it goes to Save As.
-        If HouseNameFile = "Nouveau Projet.par" Then
+        If HouseNameFile = HOUSE_FILE_DEFAULT_NAME Then
             EnregistrersousToolStripMenuItem_Click(sender, e)
         Else
             MiseAJourParametresSimulation()
@@ -457,13 +452,13 @@ Partial Public Class Form1
         ClimEfficacite = 1
         ClimCout = COUT_KWH
 
-        Longitude = -71.9387
-        Latitude = 45.4053
+        Longitude = LONGITUDE_DEFAULT
+        Latitude = LATITUDE_DEFAULT
         OrientationMaison = 0
 
         SimFixeDateHeure = Now()
         SimFixeTempExt = 0
-        SimSoleilEnsoleillement = 0.48
+        SimSoleilEnsoleillement = ENSOLEILLEMENT_DEFAULT
 
 
         SimJourDate = Now.Date
@@ -479,7 +474,7 @@ Partial Public Class Form1
         ' This forces the weather data to be read on the next annual run.
         DateAnnuelleChangee = True
 
-        HouseNameFile = "Nouveau Projet.par"
+        HouseNameFile = HOUSE_FILE_DEFAULT_NAME
 
         Me.Text = "HouseSim | Simulateur de maison éco-énergétique | " & HouseNameFile
         MiseAJourChampsSimulation()
@@ -488,9 +483,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub NouveauToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NouveauToolStripMenuItem1.Click
-        Dim Rep As MsgBoxResult = FermeProjet(sender, e)
-        If Rep = MsgBoxResult.Cancel Then : Exit Sub
-        End If
+        If FermeProjet(sender, e) = MsgBoxResult.Cancel Then Exit Sub
         InitialiseProjet()
 
     End Sub
